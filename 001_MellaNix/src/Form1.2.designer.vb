@@ -1,0 +1,72 @@
+Partial Class Form1
+     Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents btnConnectGSM As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnConnectUSB As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents btnApply As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents btnOptions As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents btnDeviceInfo As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents btnHelp As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents lblPort As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents lblDevice As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents lblInfo As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents tsProtokolV As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents tsInterface As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents lblLog As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents pbProgress As System.Windows.Forms.ToolStripProgressBar
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+
+
+   Friend WithEvents TIZM_nud As System.Windows.Forms.NumericUpDown
+   Friend WithEvents ADRESSRADIO_NUD As System.Windows.Forms.NumericUpDown
+   Friend WithEvents BaudRate As System.Windows.Forms.ComboBox
+   Friend WithEvents Label1 As System.Windows.Forms.Label
+   Friend WithEvents Button1 As System.Windows.Forms.Button
+   Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+   Friend WithEvents D_RB As System.Windows.Forms.RadioButton
+   Friend WithEvents F_RB As System.Windows.Forms.RadioButton
+   Friend WithEvents pnlTizm As System.Windows.Forms.Panel
+   Friend WithEvents Label3 As System.Windows.Forms.Label
+   Friend WithEvents lblType As System.Windows.Forms.Label
+   Friend WithEvents Panel1 As System.Windows.Forms.Panel
+   Friend WithEvents btnMore As System.Windows.Forms.Button
+    Friend WithEvents gbCC1101 As System.Windows.Forms.GroupBox
+    Friend WithEvents R0 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents R35 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents R23 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents R41 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents R29 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents R17 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents R44 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents R32 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents R20 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents R46 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents R34 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents R22 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents R38 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents R26 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents R14 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents R40 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents R28 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents R16 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,257 @@
+Imports Device
+
+Partial Public Class Form2
+    Inherits System.Windows.Forms.Form
+
+    Private WithEvents device As clDevice
+
+
+    'Процедура создания формы 
+    Public Sub New(ByVal _device As clDevice)
+
+        InitializeComponent()
+
+        Me.device = _device
+
+        ' The check box shows the opposite of FindFF_Radio.
+        CheckBox1.Checked = Not device.FindFF_Radio
+
+        TIZM_nud.Value = device.DeviceProgram_Radio.TIZM
+        BaudRate.Text = device.DeviceProgram_Radio.BAUDRATE
+
+        'Свернуть
+        Me.Size = New Size(324, 315)
+
+    End Sub
+
+
+#Region "Вкладка модуль питания"
+
+    Private Sub btnConnectGSM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConnectGSM.Click
+        lblDevice.Text = "Поиск...."
+        Me.Enabled = False
+
+        device.check_from_radio = True
+
+        device.RUN(clDevice.eCMD.FIND_DEVICE)
+
+    End Sub
+
+    Private Sub device_EventFinish(ByVal CMD As clDevice.eCMD, ByVal Rezult As System.Windows.Forms.DialogResult) Handles device.EventFinish
+
+        ' EventFinish also fires for commands this form did not start, so only act when
+        ' check_from_radio has been set by the search or Apply button.
+        If device.check_from_radio = False Then Exit Sub
+
+        Select Case CMD
+            Case clDevice.eCMD.FIND_DEVICE
+                If Rezult = Windows.Forms.DialogResult.OK Then
+                    ' The form stays disabled while the read runs. It is enabled again only when
+                    ' READ_DEVICE finishes.
+                    Me.Enabled = False
+
+                    lblDevice.Text = device.DeviceProgram_Radio.GetName 'Управление
+
+                    device.RUN(clDevice.eCMD.READ_DEVICE)
+
+                    lblDevice.Text = device.DeviceDevice_Radio.GetName 'Устройство
+                Else
+                    lblDevice.Text = "Устройство не подключено"
+                    Me.Enabled = True
+                End If
+
+            Case clDevice.eCMD.READ_DEVICE
+
+                Try
+
+                    ' The chip has 55 registers, shown in controls R0 to R54. These must be direct
+                    ' children of gbCC1101_, because Find does not search nested controls.
+                    For SS As Integer = 0 To 54
+                        Dim K As Integer = gbCC1101_.Controls.IndexOfKey("R" & SS.ToString)
+                        CType(gbCC1101_.Controls.Find("R" & SS.ToString, False)(0), NumericUpDown).Value = device.DeviceDevice_Radio.CC1101.Parametr(SS)
+                    Next
+
+                    ' Register 9 is the radio address. It is shown both here and in R9.
+                    ADRESSRADIO_NUD.Value = device.DeviceDevice_Radio.CC1101.Parametr(9)
+                    TIZM_nud.Value = device.DeviceDevice_Radio.TIZM
+
+                    BaudRate.Text = device.DeviceDevice_Radio.BAUDRATE
+
+                    If device.DeviceProgram_Radio.REGIN_IN_OUT = 1 Then F_RB.Checked = True
+                    If device.DeviceProgram_Radio.REGIN_IN_OUT = 0 Then D_RB.Checked = True
+
+
+                    Select Case device.DeviceDevice_Radio.GetTypeDevice
+                        Case clDeviceInfo.eDevices.RADIO_PHU
+                            lblType.Text = "Приемник"
+                            GroupBox1.Text = "Режим работы выхода"
+                            F_RB.Text = "Частотный выход"
+                            D_RB.Text = "Дискретный выход"
+
+                            pnlTizm.Enabled = False
+                            GroupBox1.Enabled = True
+
+                        Case clDeviceInfo.eDevices.RADIO_PHD
+                            lblType.Text = "Передатчик"
+                            GroupBox1.Text = "Режим работы входа"
+                            F_RB.Text = "Частотный вход"
+                            D_RB.Text = "Дискретный вход"
+                            pnlTizm.Enabled = True
+
+                            GroupBox1.Enabled = False
+                        Case Else
+                            lblType.Text = "Неопределён"
+                            pnlTizm.Enabled = True
+                    End Select
+
+                    ' This runs after the controls are filled, since filling them fires handlers
+                    ' that copy the read values into DeviceProgram_Radio.
+                    device.DeviceProgram_Radio.Reset()
+
+                    Me.Enabled = True
+
+                Catch ex As Exception
+
+                End Try
+
+            Case clDevice.eCMD.Save_DEVICE
+
+                device.DeviceProgram_Radio.Reset()
+                Me.Enabled = True
+            Case clDevice.eCMD.RESET_DEVICE
+
+        End Select
+
+        ' The Apply button state is recomputed after every finished command, including failed
+        ' ones.
+        btnApply.Enabled = device.DeviceProgram_Radio.IsChangeGlobal
+    End Sub
+
+    Private Sub device_EventMessage(ByVal str As String, ByVal count As Integer, ByVal max_value As Integer) Handles device.EventMessageDeviceRadio
+        lblInfo.Text = str
+    End Sub
+
+    Private Sub device_EventValueChanged(ByVal val As Boolean) Handles device.EventValueChanged_DeviceRadio
+
+        If val Then
+
+            If Not device.DeviceDevice_Radio Is Nothing Then
+
+                ' Apply is enabled only after a device of known type has been read.
+                If Not device.DeviceDevice_Radio.GetTypeDevice = clDeviceInfo.eDevices.NULL Then
+                    btnApply.Enabled = True
+                End If
+
+            End If
+
+        End If
+
+    End Sub
+
+    Private Sub BaudRate_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BaudRate.SelectedIndexChanged
+        If Not device Is Nothing Then
+            device.DeviceProgram_Radio.BAUDRATE = BaudRate.Text
+        End If
+    End Sub
+
+    Private Sub TIZM_nud_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TIZM_nud.ValueChanged
+        If Not device Is Nothing Then
+            device.DeviceProgram_Radio.TIZM = TIZM_nud.Value
+        End If
+    End Sub
+
+    Private Sub ADRESSRADIO_NUD_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ADRESSRADIO_NUD.ValueChanged
+        If Not device Is Nothing Then
+            ' Writing R9 from here does not raise its Click handler, so the two controls do not
+            ' update each other in a loop.
+            device.DeviceProgram_Radio.CC1101.Parametr(9) = CInt(ADRESSRADIO_NUD.Value)
+            R9.Value = CInt(ADRESSRADIO_NUD.Value)
+        End If
+    End Sub
+
+    Private Sub btnApply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnApply.Click
+        Me.Enabled = False
+
+        device.check_from_radio = True
+
+        device.RUN(clDevice.eCMD.Save_DEVICE)
+    End Sub
+
+    Private Sub CheckBox1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox1.Click
+        device.FindFF_Radio = Not CheckBox1.Checked
+    End Sub
+
+    ''' <summary>
+    ''' Both radio buttons share this handler. The measuring period can be edited only in frequency
+    ''' mode.
+    ''' </summary>
+    Private Sub D_RB_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles F_RB.CheckedChanged, D_RB.CheckedChanged
+        If Not device Is Nothing Then
+            If F_RB.Checked Then
+                device.DeviceProgram_Radio.REGIN_IN_OUT = 1
+                TIZM_nud.Enabled = True
+            End If
+            If D_RB.Checked Then
+                device.DeviceProgram_Radio.REGIN_IN_OUT = 0
+                TIZM_nud.Enabled = False
+            End If
+        End If
+    End Sub
+
+    Private Sub btnMore_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMore.Click
+        If btnMore.Text = ">>" Then
+            btnMore.Text = "<<"
+            ' This is the expanded size, which shows the register panel. The collapsed size
+            ' matches the one set in the constructor.
+            Me.Size = New Size(661, 678)
+        Else
+            btnMore.Text = ">>"
+            Me.Size = New Size(324, 315)
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' These handlers use Click rather than ValueChanged, so filling R0–R54 in code never writes
+    ''' back into DeviceProgram_Radio. Only user clicks change a register.
+    ''' </summary>
+    Private Sub R0_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles R0.Click, R1.Click, R10.Click, R11.Click, R12.Click, R13.Click, R14.Click, R15.Click, R16.Click, R17.Click, R18.Click, R19.Click, R2.Click, R20.Click, R21.Click, R22.Click, R23.Click, R24.Click, R25.Click, R26.Click, R27.Click, R28.Click, R29.Click, R3.Click, R30.Click, R31.Click, R32.Click, R33.Click, R34.Click, R35.Click, R36.Click, R37.Click, R38.Click, R39.Click, R4.Click, R40.Click, R41.Click, R42.Click, R43.Click, R44.Click, R45.Click, R46.Click, R47.Click, R48.Click, R49.Click, R5.Click, R50.Click, R51.Click, R52.Click, R53.Click, R54.Click, R6.Click, R7.Click, R8.Click, R9.Click
+
+        If Not device Is Nothing Then
+            Dim obj As NumericUpDown = sender
+
+            ' The control name is "R" plus the register index, so "R12" becomes 12.
+            Dim ind As Integer = obj.Name.Remove(0, 1)
+
+            device.DeviceProgram_Radio.CC1101.Parametr(ind) = CInt(obj.Value)
+
+            If ind = 9 Then
+                ' Setting the address control raises its ValueChanged handler, which also stores
+                ' register 9 in DeviceProgram_Radio.
+                ADRESSRADIO_NUD.Value = obj.Value
+            End If
+
+
+        End If
+
+
+    End Sub
+
+    Private Sub btnCC1101default_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCC1101default.Click
+        If Not device Is Nothing Then
+
+            ' The restored defaults go only into DeviceProgram_Radio and the register fields. The
+            ' module gets them only when Apply is pressed.
+            device.DeviceProgram_Radio.CC1101.Default()
+            device.DeviceProgram_Radio.CC1101.Reset(True)
+
+            For SS As Integer = 0 To 54
+                CType(gbCC1101_.Controls.Find("R" & SS.ToString, False)(0), NumericUpDown).Value = device.DeviceProgram_Radio.CC1101.Parametr(SS)
+            Next
+
+        End If
+    End Sub
+
+#End Region
+
+End Class
