@@ -225,7 +225,158 @@ Partial Public Class clDevice
 
 #End Region
 
-    
+#Region "Чтение и запись параметров"
+
+    ' The text protocol's keys: TIZM, BAUDRATE, REGIM, then the registers R0..R54.
+    Private Const ParamCount As Integer = 58
+    Private Function ParamKey(ByVal idx As Integer) As String
+        Select Case idx
+            Case 0 : Return "TIZM"
+            Case 1 : Return "BAUDRATE"
+            Case 2 : Return "REGIM"
+        End Select
+        Return "R" & (idx - 3)
+    End Function
+    Private Function ParamValue(ByVal di As clDeviceInfo, ByVal idx As Integer) As Integer
+        Select Case idx
+            Case 0 : Return di.TIZM
+            Case 1 : Return di.BAUDRATE
+            Case 2 : Return di.REGIN_IN_OUT
+        End Select
+        Return di.CC1101.Parametr(idx - 3)
+    End Function
+    ''' <summary>
+    ''' Stores a value read from the device, without a change flag.
+    ''' </summary>
+    Private Sub SetParamValue(ByVal di As clDeviceInfo, ByVal idx As Integer, ByVal value As Integer)
+        Select Case idx
+            Case 0 : di.TIZM(False) = value
+            Case 1 : di.BAUDRATE(False) = value
+            Case 2 : di.REGIN_IN_OUT(False) = value
+            Case Else : di.CC1101.Parametr(idx - 3, False) = value
+        End Select
+    End Sub
+    Private Function IsParamChanged(ByVal di As clDeviceInfo, ByVal idx As Integer) As Boolean
+        Select Case idx
+            Case 0 : Return di.IsChangeTizm
+            Case 1 : Return di.IsChangeBaudrate
+            Case 2 : Return di.IsChangeRegimInOut
+        End Select
+        Return di.CC1101.IsChangeParametr(idx - 3)
+    End Function
+
+    ''' <summary>
+    ''' Progress of a read or write: to the radio event while check_from_radio, else to the
+    ''' device event.
+    ''' </summary>
+    Private Sub SubUIMessage(ByVal val As String, ByVal count As Integer, ByVal max_value As Integer)
+        If check_from_radio Then
+            SubUIMessageDeviceRadio(val, count, max_value)
+        Else
+            SubUIMessageDevice(val, count, max_value)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Worker thread. Reads every parameter of the module (through REMOTE= when check_from_radio)
+    ''' into DeviceDevice and DeviceProgram, or the _Radio pair, without change flags. With True as
+    ''' its argument it only compares them with DeviceProgram and finishes OK when all match.
+    ''' </summary>
+    Private Sub DoWork_ReadAll(ByVal verify As Object)
+        Dim isVerify As Boolean = CBool(verify)
+        Dim err As Integer = 0
+        Dim differ As Integer = 0
+        Dim answer As DialogResult = DialogResult.None
+        Dim val0 As String = ""
+        Dim prefix As String = If(check_from_radio, "REMOTE=", "")
+        Dim ddi As clDeviceInfo = If(check_from_radio, DeviceProgram_Radio, DeviceProgram)
+        Dim di As clDeviceInfo = If(check_from_radio, DeviceDevice_Radio, DeviceDevice)
+
+        comport.log.WriteLine(If(isVerify, "Проверка параметров", "Чтение параметров"), True, False)
+        If check_from_radio Then SubUIPrigressBarStyle(ProgressBarStyle.Marquee)
+        Try
+            If Not serial.IsOpen Then serial.Open()
+            For idx As Integer = 0 To ParamCount - 1
+                SubUIMessage("Чтение - " & ParamKey(idx), idx + 1, ParamCount)
+                If Not comport.SendRec(val0, prefix & ParamKey(idx) & "=", 1000, False, 2, True, False, True, 10) Then
+                    err += 1
+                    Exit For
+                End If
+                If isVerify Then
+                    If ParamValue(ddi, idx) <> CInt(val0) Then differ += 1
+                Else
+                    SetParamValue(di, idx, CInt(val0))
+                    SetParamValue(ddi, idx, CInt(val0))
+                End If
+            Next
+            serial.Close()
+        Catch ex As Exception
+            comport.log.WriteLine(ex.Message, True, False)
+            SubUIMessage(ex.Message, ParamCount, ParamCount)
+            err += 1
+        End Try
+
+        If err > 0 Then
+            SubUIMessage("Ошибка чтения параметров.", ParamCount, ParamCount)
+        ElseIf differ > 0 Then
+            SubUIMessage("Параметры устройства отличаются от заданных: " & differ, ParamCount, ParamCount)
+        Else
+            answer = DialogResult.OK
+            SubUIMessage("OK.", ParamCount, ParamCount)
+        End If
+        If check_from_radio Then SubUIPrigressBarStyle(ProgressBarStyle.Blocks)
+        thread = Nothing
+
+        If mParent.IsHandleCreated Then _
+            mParent.Invoke(New delegatUIFinish(AddressOf UIFinish), If(isVerify, eCMD.VerifyAll, eCMD.ReadAll), answer)
+
+        Call RequestToReconect(err)
+    End Sub
+
+    ''' <summary>
+    ''' Worker thread. Writes each parameter that DeviceProgram (or DeviceProgram_Radio) marks
+    ''' changed, and finishes OK when every write is answered OK.
+    ''' </summary>
+    Private Sub DoWork_WriteAll()
+        Dim err As Integer = 0
+        Dim answer As DialogResult = DialogResult.None
+        Dim val0 As String = ""
+        Dim prefix As String = If(check_from_radio, "REMOTE=", "")
+        Dim ddi As clDeviceInfo = If(check_from_radio, DeviceProgram_Radio, DeviceProgram)
+
+        comport.log.WriteLine("Запись параметров", True, False)
+        If check_from_radio Then SubUIPrigressBarStyle(ProgressBarStyle.Marquee)
+        Try
+            If Not serial.IsOpen Then serial.Open()
+            For idx As Integer = 0 To ParamCount - 1
+                If IsParamChanged(ddi, idx) Then
+                    SubUIMessage("Запись - " & ParamKey(idx), idx + 1, ParamCount)
+                    If Not comport.SendRec(val0, prefix & ParamKey(idx) & "=" & ParamValue(ddi, idx), 1000, False, 2, True, False, True, 10, "OK") Then err += 1
+                End If
+            Next
+            serial.Close()
+        Catch ex As Exception
+            comport.log.WriteLine(ex.Message, True, False)
+            SubUIMessage(ex.Message, ParamCount, ParamCount)
+            err += 1
+        End Try
+
+        If err = 0 Then
+            answer = DialogResult.OK
+            SubUIMessage("OK.", ParamCount, ParamCount)
+        Else
+            SubUIMessage("Ошибка записи параметров.", ParamCount, ParamCount)
+        End If
+        If check_from_radio Then SubUIPrigressBarStyle(ProgressBarStyle.Blocks)
+        thread = Nothing
+
+        If mParent.IsHandleCreated Then _
+            mParent.Invoke(New delegatUIFinish(AddressOf UIFinish), eCMD.WriteAll, answer)
+
+        Call RequestToReconect(err)
+    End Sub
+
+#End Region
 
 #Region "Произвольная команда"
 
@@ -236,6 +387,13 @@ Partial Public Class clDevice
     Public Event EventChangeStyleProgressBar(ByVal val As ProgressBarStyle)
     Private Sub UIPrigressBarStyle(ByVal obj As Object)
         RaiseEvent EventChangeStyleProgressBar(CType(obj, ProgressBarStyle))
+    End Sub
+    Private Sub SubUIPrigressBarStyle(ByVal style As ProgressBarStyle)
+        Try
+            If mParent.IsHandleCreated AndAlso Not mParent.IsDisposed Then _
+                mParent.Invoke(New delegatUIPrigressBarStyle(AddressOf UIPrigressBarStyle), style)
+        Catch ex As Exception
+        End Try
     End Sub
 
     Public Sub SetCommand(ByVal cmd As Byte, ByVal data() As Byte)
@@ -336,6 +494,19 @@ Partial Public Class clDevice
         WriteAll
         VerifyAll
         Simple
+        ' The forms name these too; no command stands behind them, so RUN ignores them.
+        Write_All_params_from_baza
+        write_to_cc1101
+        Write_all_params_one_by_one
+        CC1101_default
+        RESET_DEVICE
+        ' The forms' names for the commands above.
+        Init = DetectDevice
+        ReadAllParams = ReadAll
+        Write_all_params = WriteAll
+        FIND_DEVICE = DetectDevice
+        READ_DEVICE = ReadAll
+        Save_DEVICE = WriteAll
     End Enum
 
     Private thread As Thread = Nothing

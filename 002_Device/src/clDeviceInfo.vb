@@ -6,6 +6,12 @@ Public Class clDeviceInfo
         NONE = 0
         SYLETRA_DF_R = 1
         SYLETRA_DF_T = 2
+        ' The forms' names for the same devices.
+        RECEIVER = SYLETRA_DF_R
+        TRANSMITTER = SYLETRA_DF_T
+        RADIO_PHU = SYLETRA_DF_R
+        RADIO_PHD = SYLETRA_DF_T
+        NULL = NONE
     End Enum
 
     Private _typedevice As eDevices
@@ -192,7 +198,7 @@ Public Class clDeviceInfo
         End Get
     End Property
 
-    Public Sub Reset(ByVal value As Boolean)
+    Public Sub Reset(Optional ByVal value As Boolean = False)
         _btizm = value
         _bbaudrate = value
         _bRegimIn = value
