@@ -3,8 +3,6 @@ Imports RWini
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Private WithEvents myDevice As Device.clDevice
-
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Size = New Size(661, 326)
 

@@ -57,5 +57,11 @@ Partial Public Class Form1
     ''' assignment fails with a NullReferenceException.
     ''' </summary>
     Private rw As RWini.clRWini
+    ''' <summary>
+    ''' Assigning device attaches any Handles device.* methods to the new instance. Setting it to
+    ''' Nothing or replacing it detaches them from the previous instance, so events from an old
+    ''' object stop arriving.
+    ''' </summary>
+    Friend WithEvents myDevice As Device.clDevice
 
 End Class
