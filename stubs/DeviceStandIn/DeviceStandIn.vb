@@ -8,7 +8,7 @@ Imports System.IO
 
 Module DeviceStandIn
 
-    Class Module1
+    Class RadioModule
         Public Name As String
         Public Values As New Dictionary(Of String, Integer)
 
@@ -40,8 +40,8 @@ Module DeviceStandIn
         End Function
     End Class
 
-    Private local As New Module1("SYLETRA_DF_R", 5, 9600, 1, 3)
-    Private remote As New Module1("SYLETRA_DF_T", 3, 38400, 0, 11)
+    Private local As New RadioModule("SYLETRA_DF_R", 5, 9600, 1, 3)
+    Private remote As New RadioModule("SYLETRA_DF_T", 3, 38400, 0, 11)
     Private port As FileStream
 
     Sub Main(ByVal args() As String)
@@ -74,7 +74,7 @@ Module DeviceStandIn
         Dim line As String = Text.Encoding.ASCII.GetString(input.GetRange(0, lineEnd).ToArray).Trim(ChrW(10))
         input.RemoveRange(0, lineEnd + 1)
         If line = "" Then Return True
-        Dim target As Module1 = local
+        Dim target As RadioModule = local
         If line.StartsWith("REMOTE=") Then
             target = remote
             line = line.Substring(7)
