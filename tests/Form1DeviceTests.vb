@@ -47,7 +47,7 @@ Public Class Form1DeviceTests
     <Fact>
     Public Sub EditAndApplyReachTheModule()
         Settings(False)
-        Dim tizm As String = Ask("TIZM="), baudrate As String = Ask("BAUDRATE="), regim As String = Ask("REGIM="), r20 As String = Ask("R20=")
+        Dim tizm As String = Ask("TIZM="), baudrate As String = Ask("BAUDRATE="), regim As String = Ask("REGIM="), r20 As String = Ask("R20="), r21 As String = Ask("R21=")
         Try
             Using form As New MellaNix.Form1
                 form.Show()
@@ -60,15 +60,17 @@ Public Class Form1DeviceTests
                 form.F_RB.Checked = regim = "0"
                 Register(form, 20).Value = (CInt(r20) + 1) Mod 256
                 GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Register(form, 20), {EventArgs.Empty})
+                TypeInto(Register(form, 21), ((CInt(r21) + 1) Mod 256).ToString)
                 form.btnApply.PerformClick()
                 Assert.True(WaitFor(Function() form.Panel1.Enabled AndAlso Not form.btnApply.Enabled))
                 Assert.Equal(form.TIZM_nud.Value.ToString, Ask("TIZM="))
                 Assert.Equal(form.BaudRate.Text, Ask("BAUDRATE="))
                 Assert.Equal(If(regim = "1", "0", "1"), Ask("REGIM="))
                 Assert.Equal(Register(form, 20).Value.ToString, Ask("R20="))
+                Assert.Equal(((CInt(r21) + 1) Mod 256).ToString, Ask("R21="))
             End Using
         Finally
-            Ask("TIZM=" & tizm) : Ask("BAUDRATE=" & baudrate) : Ask("REGIM=" & regim) : Ask("R20=" & r20)
+            Ask("TIZM=" & tizm) : Ask("BAUDRATE=" & baudrate) : Ask("REGIM=" & regim) : Ask("R20=" & r20) : Ask("R21=" & r21)
         End Try
     End Sub
 
@@ -84,6 +86,7 @@ Public Class Form1DeviceTests
             For i As Integer = 0 To 54
                 Assert.Equal(defaults(i), Register(form, i).Value)
             Next
+            Assert.Equal(defaults(9), form.ADRESSRADIO_NUD.Value)
             Assert.True(form.btnApply.Enabled)
         End Using
     End Sub

@@ -42,4 +42,26 @@ Public Class Form1Tests
         Assert.Equal("False", rw.AUTO_USB)
     End Sub
 
+    ' A value the read brings that a box cannot hold leaves each window usable.
+    <Fact>
+    Public Sub ReadValueOutOfRangeLeavesWindowsUsable()
+        Settings(False)
+        Dim finish = Sub(target As Form, cmd As Device.clDevice.eCMD) target.GetType.GetMethod("device_EventFinish", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, New Object() {cmd, DialogResult.OK})
+        Using form As New MellaNix.Form1
+            form.Show()
+            form.myDevice.DeviceDevice.TIZM(False) = 0
+            form.Panel1.Enabled = False
+            finish(form, Device.clDevice.eCMD.ReadAllParams)
+            Assert.True(form.Panel1.Enabled)
+            Using remote As New MellaNix.Form2(form.myDevice)
+                remote.Show()
+                form.myDevice.check_from_radio = True
+                form.myDevice.DeviceDevice_Radio.TIZM(False) = 0
+                remote.Enabled = False
+                finish(remote, Device.clDevice.eCMD.READ_DEVICE)
+                Assert.True(remote.Enabled)
+            End Using
+        End Using
+    End Sub
+
 End Class

@@ -8,7 +8,7 @@ Public Class Form2Tests
     <Fact>
     Public Sub RemoteSearchReadApplyAndDefaults()
         Settings(False)
-        Dim tizm As String = Ask("REMOTE=TIZM=")
+        Dim tizm As String = Ask("REMOTE=TIZM="), r21 As String = Ask("REMOTE=R21=")
         Try
             Using form As New MellaNix.Form1
                 form.Show()
@@ -34,15 +34,18 @@ Public Class Form2Tests
 
                     remote.TIZM_nud.Value = If(tizm = "9", 10, 9)
                     Assert.True(remote.btnApply.Enabled)
+                    TypeInto(Register(remote, 21), ((CInt(r21) + 1) Mod 256).ToString)
                     remote.btnApply.PerformClick()
                     Assert.True(WaitFor(Function() remote.Enabled AndAlso Not remote.btnApply.Enabled))
                     Assert.Equal(remote.TIZM_nud.Value.ToString, Ask("REMOTE=TIZM="))
+                    Assert.Equal(((CInt(r21) + 1) Mod 256).ToString, Ask("REMOTE=R21="))
 
                     remote.btnCC1101default.PerformClick()
                     Dim defaults() As Byte = New Device.clDeviceInfo.clCC1101().aCC1101
                     For i As Integer = 0 To 54
                         Assert.Equal(defaults(i), Register(remote, i).Value)
                     Next
+                    Assert.Equal(defaults(9), remote.ADRESSRADIO_NUD.Value)
                     Assert.True(remote.btnApply.Enabled)
                 End Using
                 ' Once Form2 is closed, Form1 takes its own finish events again.
@@ -50,7 +53,7 @@ Public Class Form2Tests
                 Assert.True(WaitFor(Function() form.lblDevice.Text = "SYLETRA_DF_R" AndAlso form.Panel1.Enabled))
             End Using
         Finally
-            Ask("REMOTE=TIZM=" & tizm)
+            Ask("REMOTE=TIZM=" & tizm) : Ask("REMOTE=R21=" & r21)
         End Try
     End Sub
 

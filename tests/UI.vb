@@ -21,6 +21,12 @@ Public Module UI
         Return rw
     End Function
 
+    ' Types a value into the box and leaves it, as a user does with the keyboard.
+    Public Sub TypeInto(ByVal box As UpDownBase, ByVal text As String)
+        box.Text = text
+        GetType(UpDownBase).GetMethod("ValidateEditText", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, Nothing)
+    End Sub
+
 End Module
 
 ' The stand-in's ports, as stubs/device.sh names them.

@@ -54,54 +54,59 @@ Partial Public Class Form1
                 End If
 
             Case Device.clDevice.eCMD.ReadAllParams
-                Dim i As Integer
-                For i = 0 To 54
-                    ' Controls.Find searches only direct children of gbCC1101, so R0 to R54 must
-                    ' sit directly in that group box. If a name is missing, indexing (0) into the
-                    ' empty result throws.
-                    Dim textbox1 = gbCC1101.Controls.Find("R" + i.ToString, False)(0)
-                    ' Assigning Value throws ArgumentOutOfRangeException if the device value is
-                    ' outside the control's Minimum..Maximum.
-                    CType(textbox1, NumericUpDown).Value = myDevice.DeviceDevice.CC1101.Parametr(i, True)
-                Next
-                ADRESSRADIO_NUD.Value = myDevice.DeviceDevice.CC1101.Parametr(9, True)
-                Me.TIZM_nud.Value = myDevice.DeviceDevice.TIZM(True)
-                Me.BaudRate.Text = myDevice.DeviceDevice.BAUDRATE(True)
+                Try
+                    Dim i As Integer
+                    For i = 0 To 54
+                        ' Controls.Find searches only direct children of gbCC1101, so R0 to R54 must
+                        ' sit directly in that group box. If a name is missing, indexing (0) into the
+                        ' empty result throws.
+                        Dim textbox1 = gbCC1101.Controls.Find("R" + i.ToString, False)(0)
+                        ' Assigning Value throws ArgumentOutOfRangeException if the device value is
+                        ' outside the control's Minimum..Maximum.
+                        CType(textbox1, NumericUpDown).Value = myDevice.DeviceDevice.CC1101.Parametr(i, True)
+                    Next
+                    ADRESSRADIO_NUD.Value = myDevice.DeviceDevice.CC1101.Parametr(9, True)
+                    Me.TIZM_nud.Value = myDevice.DeviceDevice.TIZM(True)
+                    Me.BaudRate.Text = myDevice.DeviceDevice.BAUDRATE(True)
 
-                ' A value other than 0 or 1 leaves both radio buttons unchanged.
-                If myDevice.DeviceProgram.REGIN_IN_OUT(True) = 1 Then
-                    Me.F_RB.Checked = True
+                    ' A value other than 0 or 1 leaves both radio buttons unchanged.
+                    If myDevice.DeviceDevice.REGIN_IN_OUT(True) = 1 Then
+                        Me.F_RB.Checked = True
 
-                End If
-                If myDevice.DeviceProgram.REGIN_IN_OUT(True) = 0 Then
-                    Me.D_RB.Checked = True
-                End If
+                    End If
+                    If myDevice.DeviceDevice.REGIN_IN_OUT(True) = 0 Then
+                        Me.D_RB.Checked = True
+                    End If
 
-                Select Case myDevice.DeviceDevice.GetTypeDevice
-                    Case Device.clDeviceInfo.eDevices.RECEIVER
-                        Me.lblType.Text = "Приемник"
-                        Me.GroupBox1.Text = "Режим работы выхода"
-                        Me.F_RB.Text = "Частотный выход"
-                        Me.D_RB.Text = "Дискретный выход"
-                        Me.pnlTizm.Enabled = False
-                        Me.GroupBox1.Enabled = True
+                    Select Case myDevice.DeviceDevice.GetTypeDevice
+                        Case Device.clDeviceInfo.eDevices.RECEIVER
+                            Me.lblType.Text = "Приемник"
+                            Me.GroupBox1.Text = "Режим работы выхода"
+                            Me.F_RB.Text = "Частотный выход"
+                            Me.D_RB.Text = "Дискретный выход"
+                            Me.pnlTizm.Enabled = False
+                            Me.GroupBox1.Enabled = True
 
-                    Case Device.clDeviceInfo.eDevices.TRANSMITTER
-                        Me.lblType.Text = "Передатчик"
-                        Me.GroupBox1.Text = "Режим работы входа"
-                        Me.F_RB.Text = "Частотный вход"
-                        Me.D_RB.Text = "Дискретный вход"
-                        Me.pnlTizm.Enabled = True
-                        Me.GroupBox1.Enabled = False
-                    ' An unknown type leaves GroupBox1's enabled state as it was.
-                    Case Else
-                        lblType.Text = "Неопределён"
-                        pnlTizm.Enabled = True
-                End Select
-                ' This runs only after every control is filled, because filling them fires the
-                ' ValueChanged handlers that write back into DeviceProgram.
-                Me.myDevice.DeviceProgram.Reset(False)
-                Me.Panel1.Enabled = True
+                        Case Device.clDeviceInfo.eDevices.TRANSMITTER
+                            Me.lblType.Text = "Передатчик"
+                            Me.GroupBox1.Text = "Режим работы входа"
+                            Me.F_RB.Text = "Частотный вход"
+                            Me.D_RB.Text = "Дискретный вход"
+                            Me.pnlTizm.Enabled = True
+                            Me.GroupBox1.Enabled = False
+                        ' An unknown type leaves GroupBox1's enabled state as it was.
+                        Case Else
+                            lblType.Text = "Неопределён"
+                            pnlTizm.Enabled = True
+                    End Select
+                    ' This runs only after every control is filled, because filling them fires the
+                    ' ValueChanged handlers that write back into DeviceProgram.
+                    Me.myDevice.DeviceProgram.Reset(False)
+                    Me.Panel1.Enabled = True
+                Catch ex As Exception
+                    lblInfo.Text = ex.Message
+                    Me.Panel1.Enabled = True
+                End Try
             Case Device.clDevice.eCMD.Write_All_params_from_baza
             Case Device.clDevice.eCMD.write_to_cc1101
             Case Device.clDevice.eCMD.Write_all_params
@@ -154,6 +159,7 @@ Partial Public Class Form1
             rw.CONNECT_TO_START = frmOptions.chkStartDevice.Checked.ToString
 
         End If
+        frmOptions.Dispose()
 
 
     End Sub
@@ -242,10 +248,10 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Register edits are recorded on Click, not ValueChanged. Code that sets Value (reading,
-    ''' defaults, the address mirror) therefore does not write back through here.
+    ''' Register edits are recorded on ValueChanged, so a typed value is stored as well as a click.
+    ''' Code that sets Value (reading, defaults, the address mirror) stores what DeviceProgram holds.
     ''' </summary>
-    Private Sub R0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles R0.Click, R1.Click, R2.Click, R3.Click, R4.Click, R5.Click, R6.Click, R7.Click, R8.Click, R9.Click, R10.Click, R11.Click, R12.Click, R13.Click, R14.Click, R15.Click, R16.Click, R17.Click, R18.Click, R19.Click, R20.Click, R21.Click, R22.Click, R23.Click, R24.Click, R25.Click, R26.Click, R27.Click, R28.Click, R29.Click, R30.Click, R31.Click, R32.Click, R33.Click, R34.Click, R35.Click, R36.Click, R37.Click, R38.Click, R39.Click, R40.Click, R41.Click, R42.Click, R43.Click, R44.Click, R45.Click, R46.Click, R47.Click, R48.Click, R49.Click, R50.Click, R51.Click, R52.Click, R53.Click, R54.Click
+    Private Sub R0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles R0.ValueChanged, R1.ValueChanged, R2.ValueChanged, R3.ValueChanged, R4.ValueChanged, R5.ValueChanged, R6.ValueChanged, R7.ValueChanged, R8.ValueChanged, R9.ValueChanged, R10.ValueChanged, R11.ValueChanged, R12.ValueChanged, R13.ValueChanged, R14.ValueChanged, R15.ValueChanged, R16.ValueChanged, R17.ValueChanged, R18.ValueChanged, R19.ValueChanged, R20.ValueChanged, R21.ValueChanged, R22.ValueChanged, R23.ValueChanged, R24.ValueChanged, R25.ValueChanged, R26.ValueChanged, R27.ValueChanged, R28.ValueChanged, R29.ValueChanged, R30.ValueChanged, R31.ValueChanged, R32.ValueChanged, R33.ValueChanged, R34.ValueChanged, R35.ValueChanged, R36.ValueChanged, R37.ValueChanged, R38.ValueChanged, R39.ValueChanged, R40.ValueChanged, R41.ValueChanged, R42.ValueChanged, R43.ValueChanged, R44.ValueChanged, R45.ValueChanged, R46.ValueChanged, R47.ValueChanged, R48.ValueChanged, R49.ValueChanged, R50.ValueChanged, R51.ValueChanged, R52.ValueChanged, R53.ValueChanged, R54.ValueChanged
         If myDevice IsNot Nothing Then
 
             Dim control1 = CType(sender, NumericUpDown)
@@ -255,7 +261,7 @@ Partial Public Class Form1
             Dim index As Integer = Convert.ToInt32(control1.Name.Remove(0, 1))
             myDevice.DeviceProgram.CC1101.Parametr(index, True) = Convert.ToInt32(control1.Value)
             ' R9 and ADRESSRADIO_NUD show the same radio address. Each handler updates the other,
-            ' and no loop occurs because R9 does not handle ValueChanged.
+            ' and no loop occurs because an equal Value raises no ValueChanged.
             If index = 9 Then
                 ADRESSRADIO_NUD.Value = control1.Value
             End If
@@ -266,7 +272,7 @@ Partial Public Class Form1
         If myDevice IsNot Nothing Then
             myDevice.DeviceProgram.CC1101.[default]()
             ' The defaults are loaded into DeviceProgram before the controls are refreshed,
-            ' because setting Value does not raise Click.
+            ' because setting Value stores the control's value back into DeviceProgram.
             myDevice.DeviceProgram.CC1101.Reset(True)
             Dim i As Integer
             For i = 0 To 54

@@ -77,8 +77,8 @@ Partial Public Class Form2
 
                     BaudRate.Text = device.DeviceDevice_Radio.BAUDRATE
 
-                    If device.DeviceProgram_Radio.REGIN_IN_OUT = 1 Then F_RB.Checked = True
-                    If device.DeviceProgram_Radio.REGIN_IN_OUT = 0 Then D_RB.Checked = True
+                    If device.DeviceDevice_Radio.REGIN_IN_OUT = 1 Then F_RB.Checked = True
+                    If device.DeviceDevice_Radio.REGIN_IN_OUT = 0 Then D_RB.Checked = True
 
 
                     Select Case device.DeviceDevice_Radio.GetTypeDevice
@@ -111,7 +111,8 @@ Partial Public Class Form2
                     Me.Enabled = True
 
                 Catch ex As Exception
-
+                    lblInfo.Text = ex.Message
+                    Me.Enabled = True
                 End Try
 
             Case clDevice.eCMD.Save_DEVICE
@@ -162,8 +163,8 @@ Partial Public Class Form2
 
     Private Sub ADRESSRADIO_NUD_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ADRESSRADIO_NUD.ValueChanged
         If Not device Is Nothing Then
-            ' Writing R9 from here does not raise its Click handler, so the two controls do not
-            ' update each other in a loop.
+            ' Writing R9 from here raises its ValueChanged handler, which sets this control to the
+            ' value it already has, so the two controls do not update each other in a loop.
             device.DeviceProgram_Radio.CC1101.Parametr(9) = CInt(ADRESSRADIO_NUD.Value)
             R9.Value = CInt(ADRESSRADIO_NUD.Value)
         End If
@@ -212,10 +213,10 @@ Partial Public Class Form2
     End Sub
 
     ''' <summary>
-    ''' These handlers use Click rather than ValueChanged, so filling R0–R54 in code never writes
-    ''' back into DeviceProgram_Radio. Only user clicks change a register.
+    ''' These handlers use ValueChanged, so a typed value is stored as well as a click. Filling
+    ''' R0–R54 in code stores what DeviceProgram_Radio already holds.
     ''' </summary>
-    Private Sub R0_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles R0.Click, R1.Click, R10.Click, R11.Click, R12.Click, R13.Click, R14.Click, R15.Click, R16.Click, R17.Click, R18.Click, R19.Click, R2.Click, R20.Click, R21.Click, R22.Click, R23.Click, R24.Click, R25.Click, R26.Click, R27.Click, R28.Click, R29.Click, R3.Click, R30.Click, R31.Click, R32.Click, R33.Click, R34.Click, R35.Click, R36.Click, R37.Click, R38.Click, R39.Click, R4.Click, R40.Click, R41.Click, R42.Click, R43.Click, R44.Click, R45.Click, R46.Click, R47.Click, R48.Click, R49.Click, R5.Click, R50.Click, R51.Click, R52.Click, R53.Click, R54.Click, R6.Click, R7.Click, R8.Click, R9.Click
+    Private Sub R0_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles R0.ValueChanged, R1.ValueChanged, R10.ValueChanged, R11.ValueChanged, R12.ValueChanged, R13.ValueChanged, R14.ValueChanged, R15.ValueChanged, R16.ValueChanged, R17.ValueChanged, R18.ValueChanged, R19.ValueChanged, R2.ValueChanged, R20.ValueChanged, R21.ValueChanged, R22.ValueChanged, R23.ValueChanged, R24.ValueChanged, R25.ValueChanged, R26.ValueChanged, R27.ValueChanged, R28.ValueChanged, R29.ValueChanged, R3.ValueChanged, R30.ValueChanged, R31.ValueChanged, R32.ValueChanged, R33.ValueChanged, R34.ValueChanged, R35.ValueChanged, R36.ValueChanged, R37.ValueChanged, R38.ValueChanged, R39.ValueChanged, R4.ValueChanged, R40.ValueChanged, R41.ValueChanged, R42.ValueChanged, R43.ValueChanged, R44.ValueChanged, R45.ValueChanged, R46.ValueChanged, R47.ValueChanged, R48.ValueChanged, R49.ValueChanged, R5.ValueChanged, R50.ValueChanged, R51.ValueChanged, R52.ValueChanged, R53.ValueChanged, R54.ValueChanged, R6.ValueChanged, R7.ValueChanged, R8.ValueChanged, R9.ValueChanged
 
         If Not device Is Nothing Then
             Dim obj As NumericUpDown = sender
