@@ -13,8 +13,8 @@ Public Class clPortView
         Me.Port.Items.AddRange(SerialPort.GetPortNames())
         Me.Parity.Items.AddRange(System.Enum.GetNames(GetType(Parity)))
         Me.StopBits.Items.AddRange(System.Enum.GetNames(GetType(StopBits)))
-        ' With no serial ports the list is empty and this line throws.
-        Me.Port.SelectedIndex = 0
+        ' With no serial ports the list is empty and no port is selected.
+        If Me.Port.Items.Count > 0 Then Me.Port.SelectedIndex = 0
         Me.Parity.SelectedIndex = 0
         ' GetNames orders by value, so index 1 is "One". Index 3 below is 9600 baud.
         Me.StopBits.SelectedIndex = 1
@@ -148,7 +148,7 @@ Public Class clPortView
             Dim statePort As String = "Close"
             If comport.Port.IsOpen Then statePort = "Open"
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
     Private Sub UIText(ByVal val As Char)
