@@ -189,8 +189,7 @@ Partial Public Class clDevice
             comport.log.WriteLine(port, True, False)
 
             Try
-                ' PortName cannot be changed while the port is open. This also closes a port left
-                ' open when an exception hit the previous iteration.
+                ' PortName cannot be changed while the port is open.
                 If (serial.IsOpen = True) Then serial.Close()
                 SubUIMessageDevice(port, device_count, max_value)
                 comport.Port.PortName = port
@@ -209,6 +208,7 @@ Partial Public Class clDevice
                 End If
 
             Catch ex As Exception
+                serial.Close()
                 comport.log.WriteLine(ex.Message, True, False)
                 SubUIMessageDevice(port & " - " & ex.Message, device_count, max_value)
             End Try
@@ -311,6 +311,7 @@ Partial Public Class clDevice
             Next
             serial.Close()
         Catch ex As Exception
+            serial.Close()
             comport.log.WriteLine(ex.Message, True, False)
             SubUIMessage(ex.Message, ParamCount, ParamCount)
             err += 1
@@ -356,6 +357,7 @@ Partial Public Class clDevice
             Next
             serial.Close()
         Catch ex As Exception
+            serial.Close()
             comport.log.WriteLine(ex.Message, True, False)
             SubUIMessage(ex.Message, ParamCount, ParamCount)
             err += 1
@@ -443,6 +445,7 @@ Partial Public Class clDevice
                     SubUIMessageDevice("Ошибка записи команды.", max_value, max_value)
                 End If
             Catch ex As Exception
+                serial.Close()
                 comport.log.WriteLine(ex.Message, True, False)
                 SubUIMessageDevice(ex.Message, max_value, max_value)
                 err = err + 1
