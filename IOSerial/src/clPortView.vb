@@ -96,7 +96,7 @@ Public Class clPortView
         Me.comport.log.WriteLine("->" + vbTab + val, True, False)
     End Sub
 
-    Private Sub Upper_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Upper.Click
+    Private Sub Upper_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Upper.Click
         If Me.Upper.Checked Then
             Me.txtSend.CharacterCasing = CharacterCasing.Upper
         Else
@@ -104,7 +104,7 @@ Public Class clPortView
         End If
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClear.Click
+    Private Sub btnClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClear.Click
         Me.RichTextBox1.Text = ""
     End Sub
 

@@ -149,7 +149,7 @@ Partial Public Class Form1
         If frmOptions.ShowDialog = Windows.Forms.DialogResult.OK Then
             rw.PORT = frmOptions.Port.Text
             rw.PARITY = frmOptions.Parity.Text
-            rw.HANDSHAKE = frmOptions.DriveThread.Text
+            rw.HANDSHAKE = frmOptions.Handshake.Text
             rw.STOPBITS = frmOptions.StopBits.Text
             rw.BAUDRATE = frmOptions.BaudRate.Text
             rw.DATABITS = frmOptions.DataBits.Value.ToString
@@ -186,13 +186,13 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub TIZM_nud_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TIZM_nud.ValueChanged
+    Private Sub TIZM_nud_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TIZM_nud.ValueChanged
         If myDevice IsNot Nothing Then
             myDevice.DeviceProgram.TIZM(True) = Convert.ToInt32(TIZM_nud.Value)
         End If
     End Sub
 
-    Private Sub ADRESSRADIO_NUD_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ADRESSRADIO_NUD.ValueChanged
+    Private Sub ADRESSRADIO_NUD_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ADRESSRADIO_NUD.ValueChanged
         If myDevice IsNot Nothing Then
             myDevice.DeviceProgram.CC1101.Parametr(9, True) = Convert.ToInt32(ADRESSRADIO_NUD.Value)
             R9.Value = Convert.ToInt32(ADRESSRADIO_NUD.Value)
@@ -251,7 +251,7 @@ Partial Public Class Form1
     ''' Register edits are recorded on ValueChanged, so a typed value is stored as well as a click.
     ''' Code that sets Value (reading, defaults, the address mirror) stores what DeviceProgram holds.
     ''' </summary>
-    Private Sub R0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles R0.ValueChanged, R1.ValueChanged, R2.ValueChanged, R3.ValueChanged, R4.ValueChanged, R5.ValueChanged, R6.ValueChanged, R7.ValueChanged, R8.ValueChanged, R9.ValueChanged, R10.ValueChanged, R11.ValueChanged, R12.ValueChanged, R13.ValueChanged, R14.ValueChanged, R15.ValueChanged, R16.ValueChanged, R17.ValueChanged, R18.ValueChanged, R19.ValueChanged, R20.ValueChanged, R21.ValueChanged, R22.ValueChanged, R23.ValueChanged, R24.ValueChanged, R25.ValueChanged, R26.ValueChanged, R27.ValueChanged, R28.ValueChanged, R29.ValueChanged, R30.ValueChanged, R31.ValueChanged, R32.ValueChanged, R33.ValueChanged, R34.ValueChanged, R35.ValueChanged, R36.ValueChanged, R37.ValueChanged, R38.ValueChanged, R39.ValueChanged, R40.ValueChanged, R41.ValueChanged, R42.ValueChanged, R43.ValueChanged, R44.ValueChanged, R45.ValueChanged, R46.ValueChanged, R47.ValueChanged, R48.ValueChanged, R49.ValueChanged, R50.ValueChanged, R51.ValueChanged, R52.ValueChanged, R53.ValueChanged, R54.ValueChanged
+    Private Sub Register_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles R0.ValueChanged, R1.ValueChanged, R2.ValueChanged, R3.ValueChanged, R4.ValueChanged, R5.ValueChanged, R6.ValueChanged, R7.ValueChanged, R8.ValueChanged, R9.ValueChanged, R10.ValueChanged, R11.ValueChanged, R12.ValueChanged, R13.ValueChanged, R14.ValueChanged, R15.ValueChanged, R16.ValueChanged, R17.ValueChanged, R18.ValueChanged, R19.ValueChanged, R20.ValueChanged, R21.ValueChanged, R22.ValueChanged, R23.ValueChanged, R24.ValueChanged, R25.ValueChanged, R26.ValueChanged, R27.ValueChanged, R28.ValueChanged, R29.ValueChanged, R30.ValueChanged, R31.ValueChanged, R32.ValueChanged, R33.ValueChanged, R34.ValueChanged, R35.ValueChanged, R36.ValueChanged, R37.ValueChanged, R38.ValueChanged, R39.ValueChanged, R40.ValueChanged, R41.ValueChanged, R42.ValueChanged, R43.ValueChanged, R44.ValueChanged, R45.ValueChanged, R46.ValueChanged, R47.ValueChanged, R48.ValueChanged, R49.ValueChanged, R50.ValueChanged, R51.ValueChanged, R52.ValueChanged, R53.ValueChanged, R54.ValueChanged
         If myDevice IsNot Nothing Then
 
             Dim control1 = CType(sender, NumericUpDown)

@@ -155,13 +155,13 @@ Partial Public Class Form2
         End If
     End Sub
 
-    Private Sub TIZM_nud_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TIZM_nud.ValueChanged
+    Private Sub TIZM_nud_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TIZM_nud.ValueChanged
         If Not device Is Nothing Then
             device.DeviceProgram_Radio.TIZM = TIZM_nud.Value
         End If
     End Sub
 
-    Private Sub ADRESSRADIO_NUD_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ADRESSRADIO_NUD.ValueChanged
+    Private Sub ADRESSRADIO_NUD_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ADRESSRADIO_NUD.ValueChanged
         If Not device Is Nothing Then
             ' Writing R9 from here raises its ValueChanged handler, which sets this control to the
             ' value it already has, so the two controls do not update each other in a loop.
@@ -216,7 +216,7 @@ Partial Public Class Form2
     ''' These handlers use ValueChanged, so a typed value is stored as well as a click. Filling
     ''' R0–R54 in code stores what DeviceProgram_Radio already holds.
     ''' </summary>
-    Private Sub R0_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles R0.ValueChanged, R1.ValueChanged, R10.ValueChanged, R11.ValueChanged, R12.ValueChanged, R13.ValueChanged, R14.ValueChanged, R15.ValueChanged, R16.ValueChanged, R17.ValueChanged, R18.ValueChanged, R19.ValueChanged, R2.ValueChanged, R20.ValueChanged, R21.ValueChanged, R22.ValueChanged, R23.ValueChanged, R24.ValueChanged, R25.ValueChanged, R26.ValueChanged, R27.ValueChanged, R28.ValueChanged, R29.ValueChanged, R3.ValueChanged, R30.ValueChanged, R31.ValueChanged, R32.ValueChanged, R33.ValueChanged, R34.ValueChanged, R35.ValueChanged, R36.ValueChanged, R37.ValueChanged, R38.ValueChanged, R39.ValueChanged, R4.ValueChanged, R40.ValueChanged, R41.ValueChanged, R42.ValueChanged, R43.ValueChanged, R44.ValueChanged, R45.ValueChanged, R46.ValueChanged, R47.ValueChanged, R48.ValueChanged, R49.ValueChanged, R5.ValueChanged, R50.ValueChanged, R51.ValueChanged, R52.ValueChanged, R53.ValueChanged, R54.ValueChanged, R6.ValueChanged, R7.ValueChanged, R8.ValueChanged, R9.ValueChanged
+    Private Sub Register_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles R0.ValueChanged, R1.ValueChanged, R10.ValueChanged, R11.ValueChanged, R12.ValueChanged, R13.ValueChanged, R14.ValueChanged, R15.ValueChanged, R16.ValueChanged, R17.ValueChanged, R18.ValueChanged, R19.ValueChanged, R2.ValueChanged, R20.ValueChanged, R21.ValueChanged, R22.ValueChanged, R23.ValueChanged, R24.ValueChanged, R25.ValueChanged, R26.ValueChanged, R27.ValueChanged, R28.ValueChanged, R29.ValueChanged, R3.ValueChanged, R30.ValueChanged, R31.ValueChanged, R32.ValueChanged, R33.ValueChanged, R34.ValueChanged, R35.ValueChanged, R36.ValueChanged, R37.ValueChanged, R38.ValueChanged, R39.ValueChanged, R4.ValueChanged, R40.ValueChanged, R41.ValueChanged, R42.ValueChanged, R43.ValueChanged, R44.ValueChanged, R45.ValueChanged, R46.ValueChanged, R47.ValueChanged, R48.ValueChanged, R49.ValueChanged, R5.ValueChanged, R50.ValueChanged, R51.ValueChanged, R52.ValueChanged, R53.ValueChanged, R54.ValueChanged, R6.ValueChanged, R7.ValueChanged, R8.ValueChanged, R9.ValueChanged
 
         If Not device Is Nothing Then
             Dim obj As NumericUpDown = sender

@@ -22,7 +22,7 @@ Partial Class frmOptions1
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmOptions1))
         Me.GroupBox1 = New System.Windows.Forms.GroupBox
         Me.DataBits = New System.Windows.Forms.NumericUpDown
-        Me.DriveThread = New System.Windows.Forms.ComboBox
+        Me.Handshake = New System.Windows.Forms.ComboBox
         Me.StopBits = New System.Windows.Forms.ComboBox
         Me.Parity = New System.Windows.Forms.ComboBox
         Me.BaudRate = New System.Windows.Forms.ComboBox
@@ -47,7 +47,7 @@ Partial Class frmOptions1
         'GroupBox1
         '
         Me.GroupBox1.Controls.Add(Me.DataBits)
-        Me.GroupBox1.Controls.Add(Me.DriveThread)
+        Me.GroupBox1.Controls.Add(Me.Handshake)
         Me.GroupBox1.Controls.Add(Me.StopBits)
         Me.GroupBox1.Controls.Add(Me.Parity)
         Me.GroupBox1.Controls.Add(Me.BaudRate)
@@ -75,14 +75,14 @@ Partial Class frmOptions1
         Me.DataBits.TabIndex = 2
         Me.DataBits.Value = New Decimal(New Integer() {8, 0, 0, 0})
         '
-        'DriveThread
+        'Handshake
         '
-        Me.DriveThread.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.DriveThread.FormattingEnabled = True
-        Me.DriveThread.Location = New System.Drawing.Point(134, 126)
-        Me.DriveThread.Name = "DriveThread"
-        Me.DriveThread.Size = New System.Drawing.Size(139, 21)
-        Me.DriveThread.TabIndex = 5
+        Me.Handshake.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.Handshake.FormattingEnabled = True
+        Me.Handshake.Location = New System.Drawing.Point(134, 126)
+        Me.Handshake.Name = "Handshake"
+        Me.Handshake.Size = New System.Drawing.Size(139, 21)
+        Me.Handshake.TabIndex = 5
         '
         'StopBits
         '
@@ -285,7 +285,7 @@ Partial Class frmOptions1
     Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents Label3 As System.Windows.Forms.Label
-    Friend WithEvents DriveThread As System.Windows.Forms.ComboBox
+    Friend WithEvents Handshake As System.Windows.Forms.ComboBox
     Friend WithEvents StopBits As System.Windows.Forms.ComboBox
     Friend WithEvents Parity As System.Windows.Forms.ComboBox
     Friend WithEvents BaudRate As System.Windows.Forms.ComboBox

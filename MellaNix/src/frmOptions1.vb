@@ -11,13 +11,13 @@ Public Class frmOptions1
         Port.Items.AddRange(SerialPort.GetPortNames)
         Parity.Items.AddRange([Enum].GetNames(GetType(Parity)))
         StopBits.Items.AddRange([Enum].GetNames(GetType(StopBits)))
-        DriveThread.Items.AddRange([Enum].GetNames(GetType(Handshake)))
+        Handshake.Items.AddRange([Enum].GetNames(GetType(Handshake)))
         ' Items must be added first: in a drop-down list, Text selects only a matching item, so a
         ' stored value not in the list leaves the box empty.
         Port.Text = rw.PORT
         Parity.Text = rw.PARITY
         StopBits.Text = rw.STOPBITS
-        DriveThread.Text = rw.HANDSHAKE
+        Handshake.Text = rw.HANDSHAKE
         BaudRate.Text = rw.BAUDRATE
         ' Throws if the stored value lies outside the 7 to 9 range.
         DataBits.Value = CDec(rw.DATABITS)
