@@ -60,10 +60,9 @@ Partial Public Class Form1
                         ' Controls.Find searches only direct children of gbCC1101, so R0 to R54 must
                         ' sit directly in that group box. If a name is missing, indexing (0) into the
                         ' empty result throws.
-                        Dim textbox1 = gbCC1101.Controls.Find("R" + i.ToString, False)(0)
                         ' Assigning Value throws ArgumentOutOfRangeException if the device value is
                         ' outside the control's Minimum..Maximum.
-                        CType(textbox1, NumericUpDown).Value = myDevice.DeviceDevice.CC1101.Parametr(i, True)
+                        CType(gbCC1101.Controls.Find("R" + i.ToString, False)(0), NumericUpDown).Value = myDevice.DeviceDevice.CC1101.Parametr(i, True)
                     Next
                     ADRESSRADIO_NUD.Value = myDevice.DeviceDevice.CC1101.Parametr(9, True)
                     Me.TIZM_nud.Value = myDevice.DeviceDevice.TIZM(True)
@@ -254,16 +253,16 @@ Partial Public Class Form1
     Private Sub Register_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles R0.ValueChanged, R1.ValueChanged, R2.ValueChanged, R3.ValueChanged, R4.ValueChanged, R5.ValueChanged, R6.ValueChanged, R7.ValueChanged, R8.ValueChanged, R9.ValueChanged, R10.ValueChanged, R11.ValueChanged, R12.ValueChanged, R13.ValueChanged, R14.ValueChanged, R15.ValueChanged, R16.ValueChanged, R17.ValueChanged, R18.ValueChanged, R19.ValueChanged, R20.ValueChanged, R21.ValueChanged, R22.ValueChanged, R23.ValueChanged, R24.ValueChanged, R25.ValueChanged, R26.ValueChanged, R27.ValueChanged, R28.ValueChanged, R29.ValueChanged, R30.ValueChanged, R31.ValueChanged, R32.ValueChanged, R33.ValueChanged, R34.ValueChanged, R35.ValueChanged, R36.ValueChanged, R37.ValueChanged, R38.ValueChanged, R39.ValueChanged, R40.ValueChanged, R41.ValueChanged, R42.ValueChanged, R43.ValueChanged, R44.ValueChanged, R45.ValueChanged, R46.ValueChanged, R47.ValueChanged, R48.ValueChanged, R49.ValueChanged, R50.ValueChanged, R51.ValueChanged, R52.ValueChanged, R53.ValueChanged, R54.ValueChanged
         If myDevice IsNot Nothing Then
 
-            Dim control1 = CType(sender, NumericUpDown)
+            Dim register = CType(sender, NumericUpDown)
 
             ' The register index is the control name after its first character, so "R9" gives 9
             ' and "R54" gives 54. Renaming a control breaks this parse.
-            Dim index As Integer = Convert.ToInt32(control1.Name.Remove(0, 1))
-            myDevice.DeviceProgram.CC1101.Parametr(index, True) = Convert.ToInt32(control1.Value)
+            Dim index As Integer = Convert.ToInt32(register.Name.Remove(0, 1))
+            myDevice.DeviceProgram.CC1101.Parametr(index, True) = Convert.ToInt32(register.Value)
             ' R9 and ADRESSRADIO_NUD show the same radio address. Each handler updates the other,
             ' and no loop occurs because an equal Value raises no ValueChanged.
             If index = 9 Then
-                ADRESSRADIO_NUD.Value = control1.Value
+                ADRESSRADIO_NUD.Value = register.Value
             End If
         End If
     End Sub
@@ -276,8 +275,7 @@ Partial Public Class Form1
             myDevice.DeviceProgram.CC1101.Reset(True)
             Dim i As Integer
             For i = 0 To 54
-                Dim textbox1 = gbCC1101.Controls.Find("R" + i.ToString, False)(0)
-                CType(textbox1, NumericUpDown).Value = myDevice.DeviceProgram.CC1101.Parametr(i, True)
+                CType(gbCC1101.Controls.Find("R" + i.ToString, False)(0), NumericUpDown).Value = myDevice.DeviceProgram.CC1101.Parametr(i, True)
             Next
         End If
     End Sub

@@ -53,12 +53,12 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Unlike the controls, rw is not WithEvents, so it can raise no handled events here. The
-    ''' constructor does not assign rw or device, so both start as Nothing and any use before
+    ''' constructor does not assign rw or myDevice, so both start as Nothing and any use before
     ''' assignment fails with a NullReferenceException.
     ''' </summary>
     Private rw As RWini.clRWini
     ''' <summary>
-    ''' Assigning device attaches any Handles device.* methods to the new instance. Setting it to
+    ''' Assigning myDevice attaches any Handles myDevice.* methods to the new instance. Setting it to
     ''' Nothing or replacing it detaches them from the previous instance, so events from an old
     ''' object stop arriving.
     ''' </summary>

@@ -66,9 +66,8 @@ Partial Public Class Form2
 
                     ' The chip has 55 registers, shown in controls R0 to R54. These must be direct
                     ' children of gbCC1101_, because Find does not search nested controls.
-                    For SS As Integer = 0 To 54
-                        Dim K As Integer = gbCC1101_.Controls.IndexOfKey("R" & SS.ToString)
-                        CType(gbCC1101_.Controls.Find("R" & SS.ToString, False)(0), NumericUpDown).Value = device.DeviceDevice_Radio.CC1101.Parametr(SS)
+                    For i As Integer = 0 To 54
+                        CType(gbCC1101_.Controls.Find("R" & i.ToString, False)(0), NumericUpDown).Value = device.DeviceDevice_Radio.CC1101.Parametr(i)
                     Next
 
                     ' Register 9 is the radio address. It is shown both here and in R9.
@@ -219,17 +218,17 @@ Partial Public Class Form2
     Private Sub Register_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles R0.ValueChanged, R1.ValueChanged, R10.ValueChanged, R11.ValueChanged, R12.ValueChanged, R13.ValueChanged, R14.ValueChanged, R15.ValueChanged, R16.ValueChanged, R17.ValueChanged, R18.ValueChanged, R19.ValueChanged, R2.ValueChanged, R20.ValueChanged, R21.ValueChanged, R22.ValueChanged, R23.ValueChanged, R24.ValueChanged, R25.ValueChanged, R26.ValueChanged, R27.ValueChanged, R28.ValueChanged, R29.ValueChanged, R3.ValueChanged, R30.ValueChanged, R31.ValueChanged, R32.ValueChanged, R33.ValueChanged, R34.ValueChanged, R35.ValueChanged, R36.ValueChanged, R37.ValueChanged, R38.ValueChanged, R39.ValueChanged, R4.ValueChanged, R40.ValueChanged, R41.ValueChanged, R42.ValueChanged, R43.ValueChanged, R44.ValueChanged, R45.ValueChanged, R46.ValueChanged, R47.ValueChanged, R48.ValueChanged, R49.ValueChanged, R5.ValueChanged, R50.ValueChanged, R51.ValueChanged, R52.ValueChanged, R53.ValueChanged, R54.ValueChanged, R6.ValueChanged, R7.ValueChanged, R8.ValueChanged, R9.ValueChanged
 
         If Not device Is Nothing Then
-            Dim obj As NumericUpDown = sender
+            Dim register As NumericUpDown = sender
 
             ' The control name is "R" plus the register index, so "R12" becomes 12.
-            Dim ind As Integer = obj.Name.Remove(0, 1)
+            Dim index As Integer = register.Name.Remove(0, 1)
 
-            device.DeviceProgram_Radio.CC1101.Parametr(ind) = CInt(obj.Value)
+            device.DeviceProgram_Radio.CC1101.Parametr(index) = CInt(register.Value)
 
-            If ind = 9 Then
+            If index = 9 Then
                 ' Setting the address control raises its ValueChanged handler, which also stores
                 ' register 9 in DeviceProgram_Radio.
-                ADRESSRADIO_NUD.Value = obj.Value
+                ADRESSRADIO_NUD.Value = register.Value
             End If
 
 
@@ -246,8 +245,8 @@ Partial Public Class Form2
             device.DeviceProgram_Radio.CC1101.Default()
             device.DeviceProgram_Radio.CC1101.Reset(True)
 
-            For SS As Integer = 0 To 54
-                CType(gbCC1101_.Controls.Find("R" & SS.ToString, False)(0), NumericUpDown).Value = device.DeviceProgram_Radio.CC1101.Parametr(SS)
+            For i As Integer = 0 To 54
+                CType(gbCC1101_.Controls.Find("R" & i.ToString, False)(0), NumericUpDown).Value = device.DeviceProgram_Radio.CC1101.Parametr(i)
             Next
 
         End If
