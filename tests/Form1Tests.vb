@@ -51,14 +51,14 @@ Public Class Form1Tests
             form.Show()
             form.myDevice.DeviceDevice.TIZM(False) = 0
             form.Panel1.Enabled = False
-            finish(form, Device.clDevice.eCMD.ReadAllParams)
+            finish(form, Device.clDevice.eCMD.ReadAll)
             Assert.True(form.Panel1.Enabled)
             Using remote As New MellaNix.Form2(form.myDevice)
                 remote.Show()
                 form.myDevice.check_from_radio = True
                 form.myDevice.DeviceDevice_Radio.TIZM(False) = 0
                 remote.Enabled = False
-                finish(remote, Device.clDevice.eCMD.READ_DEVICE)
+                finish(remote, Device.clDevice.eCMD.ReadAll)
                 Assert.True(remote.Enabled)
             End Using
         End Using

@@ -503,13 +503,6 @@ Partial Public Class clDevice
         Write_all_params_one_by_one
         CC1101_default
         RESET_DEVICE
-        ' The forms' names for the commands above.
-        Init = DetectDevice
-        ReadAllParams = ReadAll
-        Write_all_params = WriteAll
-        FIND_DEVICE = DetectDevice
-        READ_DEVICE = ReadAll
-        Save_DEVICE = WriteAll
     End Enum
 
     Private thread As Thread = Nothing

@@ -6,12 +6,6 @@ Public Class clDeviceInfo
         NONE = 0
         SYLETRA_DF_R = 1
         SYLETRA_DF_T = 2
-        ' The forms' names for the same devices.
-        RECEIVER = SYLETRA_DF_R
-        TRANSMITTER = SYLETRA_DF_T
-        RADIO_PHU = SYLETRA_DF_R
-        RADIO_PHD = SYLETRA_DF_T
-        NULL = NONE
     End Enum
 
     Private _typedevice As eDevices

@@ -17,13 +17,13 @@ Partial Public Class Form1
         myDevice.SetFindFF = False
         If rw.CONNECT_TO_START = True Then
             myDevice.check_from_radio = False
-            myDevice.RUN(Device.clDevice.eCMD.Init, Nothing)
+            myDevice.RUN(Device.clDevice.eCMD.DetectDevice, Nothing)
             lblDevice.Text = "Поиск...."
         Else
             myDevice.check_from_radio = False
             ' Reuses the Cancel path to show "not connected" and unlock the panel without
             ' searching.
-            device_EventFinish(Device.clDevice.eCMD.Init, DialogResult.Cancel)
+            device_EventFinish(Device.clDevice.eCMD.DetectDevice, DialogResult.Cancel)
         End If
 
     End Sub
@@ -35,16 +35,16 @@ Partial Public Class Form1
         ' started from this form clears it first.
         If myDevice.check_from_radio Then Return
         Select Case CMD
-            Case Device.clDevice.eCMD.Init
+            Case Device.clDevice.eCMD.DetectDevice
                 If Rezult = Windows.Forms.DialogResult.OK Then
                     Me.Panel1.Enabled = False
 
                     lblPort.Text = myDevice.comport.Port.PortName
                     lblDevice.Text = myDevice.DeviceProgram.GetName
 
-                    ' The full parameter read is chained from Init's completion. lblDevice is then
-                    ' overwritten with the device name.
-                    myDevice.RUN(Device.clDevice.eCMD.ReadAllParams, Nothing)
+                    ' The full parameter read is chained from DetectDevice's completion. lblDevice is
+                    ' then overwritten with the device name.
+                    myDevice.RUN(Device.clDevice.eCMD.ReadAll, Nothing)
                     lblDevice.Text = myDevice.DeviceDevice.GetName
 
                 Else
@@ -53,7 +53,7 @@ Partial Public Class Form1
 
                 End If
 
-            Case Device.clDevice.eCMD.ReadAllParams
+            Case Device.clDevice.eCMD.ReadAll
                 Try
                     Dim i As Integer
                     For i = 0 To 54
@@ -78,7 +78,7 @@ Partial Public Class Form1
                     End If
 
                     Select Case myDevice.DeviceDevice.GetTypeDevice
-                        Case Device.clDeviceInfo.eDevices.RECEIVER
+                        Case Device.clDeviceInfo.eDevices.SYLETRA_DF_R
                             Me.lblType.Text = "Приемник"
                             Me.GroupBox1.Text = "Режим работы выхода"
                             Me.F_RB.Text = "Частотный выход"
@@ -86,7 +86,7 @@ Partial Public Class Form1
                             Me.pnlTizm.Enabled = False
                             Me.GroupBox1.Enabled = True
 
-                        Case Device.clDeviceInfo.eDevices.TRANSMITTER
+                        Case Device.clDeviceInfo.eDevices.SYLETRA_DF_T
                             Me.lblType.Text = "Передатчик"
                             Me.GroupBox1.Text = "Режим работы входа"
                             Me.F_RB.Text = "Частотный вход"
@@ -108,7 +108,7 @@ Partial Public Class Form1
                 End Try
             Case Device.clDevice.eCMD.Write_All_params_from_baza
             Case Device.clDevice.eCMD.write_to_cc1101
-            Case Device.clDevice.eCMD.Write_all_params
+            Case Device.clDevice.eCMD.WriteAll
                 Me.myDevice.DeviceProgram.Reset(False)
                 Me.Panel1.Enabled = True
             Case Device.clDevice.eCMD.Write_all_params_one_by_one
@@ -169,7 +169,7 @@ Partial Public Class Form1
         lblDevice.Text = "Поиск...."
         Panel1.Enabled = False
         myDevice.check_from_radio = False
-        myDevice.RUN(Device.clDevice.eCMD.Init, Nothing)
+        myDevice.RUN(Device.clDevice.eCMD.DetectDevice, Nothing)
     End Sub
 
 
@@ -202,7 +202,7 @@ Partial Public Class Form1
 
         Me.Panel1.Enabled = False
         myDevice.check_from_radio = False
-        myDevice.RUN(Device.clDevice.eCMD.Write_all_params, Nothing)
+        myDevice.RUN(Device.clDevice.eCMD.WriteAll, Nothing)
     End Sub
 
 

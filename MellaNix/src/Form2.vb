@@ -33,7 +33,7 @@ Partial Public Class Form2
 
         device.check_from_radio = True
 
-        device.RUN(clDevice.eCMD.FIND_DEVICE)
+        device.RUN(clDevice.eCMD.DetectDevice)
 
     End Sub
 
@@ -44,15 +44,15 @@ Partial Public Class Form2
         If device.check_from_radio = False Then Exit Sub
 
         Select Case CMD
-            Case clDevice.eCMD.FIND_DEVICE
+            Case clDevice.eCMD.DetectDevice
                 If Rezult = Windows.Forms.DialogResult.OK Then
                     ' The form stays disabled while the read runs. It is enabled again only when
-                    ' READ_DEVICE finishes.
+                    ' ReadAll finishes.
                     Me.Enabled = False
 
                     lblDevice.Text = device.DeviceProgram_Radio.GetName 'Управление
 
-                    device.RUN(clDevice.eCMD.READ_DEVICE)
+                    device.RUN(clDevice.eCMD.ReadAll)
 
                     lblDevice.Text = device.DeviceDevice_Radio.GetName 'Устройство
                 Else
@@ -60,7 +60,7 @@ Partial Public Class Form2
                     Me.Enabled = True
                 End If
 
-            Case clDevice.eCMD.READ_DEVICE
+            Case clDevice.eCMD.ReadAll
 
                 Try
 
@@ -81,7 +81,7 @@ Partial Public Class Form2
 
 
                     Select Case device.DeviceDevice_Radio.GetTypeDevice
-                        Case clDeviceInfo.eDevices.RADIO_PHU
+                        Case clDeviceInfo.eDevices.SYLETRA_DF_R
                             lblType.Text = "Приемник"
                             GroupBox1.Text = "Режим работы выхода"
                             F_RB.Text = "Частотный выход"
@@ -90,7 +90,7 @@ Partial Public Class Form2
                             pnlTizm.Enabled = False
                             GroupBox1.Enabled = True
 
-                        Case clDeviceInfo.eDevices.RADIO_PHD
+                        Case clDeviceInfo.eDevices.SYLETRA_DF_T
                             lblType.Text = "Передатчик"
                             GroupBox1.Text = "Режим работы входа"
                             F_RB.Text = "Частотный вход"
@@ -114,7 +114,7 @@ Partial Public Class Form2
                     Me.Enabled = True
                 End Try
 
-            Case clDevice.eCMD.Save_DEVICE
+            Case clDevice.eCMD.WriteAll
 
                 device.DeviceProgram_Radio.Reset()
                 Me.Enabled = True
@@ -138,7 +138,7 @@ Partial Public Class Form2
             If Not device.DeviceDevice_Radio Is Nothing Then
 
                 ' Apply is enabled only after a device of known type has been read.
-                If Not device.DeviceDevice_Radio.GetTypeDevice = clDeviceInfo.eDevices.NULL Then
+                If Not device.DeviceDevice_Radio.GetTypeDevice = clDeviceInfo.eDevices.NONE Then
                     btnApply.Enabled = True
                 End If
 
@@ -174,7 +174,7 @@ Partial Public Class Form2
 
         device.check_from_radio = True
 
-        device.RUN(clDevice.eCMD.Save_DEVICE)
+        device.RUN(clDevice.eCMD.WriteAll)
     End Sub
 
     Private Sub CheckBox1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox1.Click
