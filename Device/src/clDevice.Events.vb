@@ -9,7 +9,7 @@ Partial Class clDevice
     Private Delegate Sub delegatUIMessage(ByVal str As String, ByVal count As Integer, ByVal max_value As Integer)
     Private Delegate Sub delegatUIMessageBox(ByVal Text As String, ByVal Title As String, ByVal Buttons As MessageBoxButtons, ByVal Icon As MessageBoxIcon)
     Private Delegate Sub delegatUIValuesEvent()
-    Private Delegate Sub delegatUIPrigressBarStyle(ByVal obj As Object)
+    Private Delegate Sub delegatUIProgressBarStyle(ByVal obj As Object)
 
 #Region "Окно сообщения"
     Private Sub UIMessageBox(ByVal Text As String, ByVal Title As String, ByVal Buttons As MessageBoxButtons, ByVal Icon As MessageBoxIcon)

@@ -241,7 +241,7 @@ Partial Public Class clDevice
         Select Case idx
             Case 0 : Return di.TIZM
             Case 1 : Return di.BAUDRATE
-            Case 2 : Return di.REGIN_IN_OUT
+            Case 2 : Return di.REGIM_IN_OUT
         End Select
         Return di.CC1101.Parametr(idx - 3)
     End Function
@@ -252,7 +252,7 @@ Partial Public Class clDevice
         Select Case idx
             Case 0 : di.TIZM(False) = value
             Case 1 : di.BAUDRATE(False) = value
-            Case 2 : di.REGIN_IN_OUT(False) = value
+            Case 2 : di.REGIM_IN_OUT(False) = value
             Case Else : di.CC1101.Parametr(idx - 3, False) = value
         End Select
     End Sub
@@ -293,7 +293,7 @@ Partial Public Class clDevice
         Dim di As clDeviceInfo = If(check_from_radio, DeviceDevice_Radio, DeviceDevice)
 
         comport.log.WriteLine(If(isVerify, "Проверка параметров", "Чтение параметров"), True, False)
-        If check_from_radio Then SubUIPrigressBarStyle(ProgressBarStyle.Marquee)
+        If check_from_radio Then SubUIProgressBarStyle(ProgressBarStyle.Marquee)
         Try
             If Not serial.IsOpen Then serial.Open()
             For idx As Integer = 0 To ParamCount - 1
@@ -325,7 +325,7 @@ Partial Public Class clDevice
             answer = DialogResult.OK
             SubUIMessage("OK.", ParamCount, ParamCount)
         End If
-        If check_from_radio Then SubUIPrigressBarStyle(ProgressBarStyle.Blocks)
+        If check_from_radio Then SubUIProgressBarStyle(ProgressBarStyle.Blocks)
         thread = Nothing
 
         If mParent.IsHandleCreated Then _
@@ -346,7 +346,7 @@ Partial Public Class clDevice
         Dim ddi As clDeviceInfo = If(check_from_radio, DeviceProgram_Radio, DeviceProgram)
 
         comport.log.WriteLine("Запись параметров", True, False)
-        If check_from_radio Then SubUIPrigressBarStyle(ProgressBarStyle.Marquee)
+        If check_from_radio Then SubUIProgressBarStyle(ProgressBarStyle.Marquee)
         Try
             If Not serial.IsOpen Then serial.Open()
             For idx As Integer = 0 To ParamCount - 1
@@ -369,7 +369,7 @@ Partial Public Class clDevice
         Else
             SubUIMessage("Ошибка записи параметров.", ParamCount, ParamCount)
         End If
-        If check_from_radio Then SubUIPrigressBarStyle(ProgressBarStyle.Blocks)
+        If check_from_radio Then SubUIProgressBarStyle(ProgressBarStyle.Blocks)
         thread = Nothing
 
         If mParent.IsHandleCreated Then _
@@ -387,13 +387,13 @@ Partial Public Class clDevice
     Private _rec_cmd() As Byte = {0}
 
     Public Event EventChangeStyleProgressBar(ByVal val As ProgressBarStyle)
-    Private Sub UIPrigressBarStyle(ByVal obj As Object)
+    Private Sub UIProgressBarStyle(ByVal obj As Object)
         RaiseEvent EventChangeStyleProgressBar(CType(obj, ProgressBarStyle))
     End Sub
-    Private Sub SubUIPrigressBarStyle(ByVal style As ProgressBarStyle)
+    Private Sub SubUIProgressBarStyle(ByVal style As ProgressBarStyle)
         Try
             If mParent.IsHandleCreated AndAlso Not mParent.IsDisposed Then _
-                mParent.Invoke(New delegatUIPrigressBarStyle(AddressOf UIPrigressBarStyle), style)
+                mParent.Invoke(New delegatUIProgressBarStyle(AddressOf UIProgressBarStyle), style)
         Catch ex As Exception
         End Try
     End Sub

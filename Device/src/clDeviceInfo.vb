@@ -124,7 +124,7 @@ Public Class clDeviceInfo
     ''' Pass isChange = False to store a value read from the device without flagging it for
     ''' writing.
     ''' </summary>
-    Public Property REGIN_IN_OUT(Optional ByVal isChange As Boolean = True) As Int32
+    Public Property REGIM_IN_OUT(Optional ByVal isChange As Boolean = True) As Int32
         Get
             Return _regim_inout
         End Get

@@ -69,11 +69,11 @@ Partial Public Class Form1
                     Me.BaudRate.Text = myDevice.DeviceDevice.BAUDRATE(True)
 
                     ' A value other than 0 or 1 leaves both radio buttons unchanged.
-                    If myDevice.DeviceDevice.REGIN_IN_OUT(True) = 1 Then
+                    If myDevice.DeviceDevice.REGIM_IN_OUT(True) = 1 Then
                         Me.F_RB.Checked = True
 
                     End If
-                    If myDevice.DeviceDevice.REGIN_IN_OUT(True) = 0 Then
+                    If myDevice.DeviceDevice.REGIM_IN_OUT(True) = 0 Then
                         Me.D_RB.Checked = True
                     End If
 
@@ -222,11 +222,11 @@ Partial Public Class Form1
     Private Sub D_RB_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles D_RB.CheckedChanged, F_RB.CheckedChanged
         If myDevice IsNot Nothing Then
             If F_RB.Checked = True Then
-                myDevice.DeviceProgram.REGIN_IN_OUT(True) = 1
+                myDevice.DeviceProgram.REGIM_IN_OUT(True) = 1
                 TIZM_nud.Enabled = True
             End If
             If D_RB.Checked = True Then
-                myDevice.DeviceProgram.REGIN_IN_OUT(True) = 0
+                myDevice.DeviceProgram.REGIM_IN_OUT(True) = 0
                 TIZM_nud.Enabled = False
             End If
         End If

@@ -76,8 +76,8 @@ Partial Public Class Form2
 
                     BaudRate.Text = device.DeviceDevice_Radio.BAUDRATE
 
-                    If device.DeviceDevice_Radio.REGIN_IN_OUT = 1 Then F_RB.Checked = True
-                    If device.DeviceDevice_Radio.REGIN_IN_OUT = 0 Then D_RB.Checked = True
+                    If device.DeviceDevice_Radio.REGIM_IN_OUT = 1 Then F_RB.Checked = True
+                    If device.DeviceDevice_Radio.REGIM_IN_OUT = 0 Then D_RB.Checked = True
 
 
                     Select Case device.DeviceDevice_Radio.GetTypeDevice
@@ -188,11 +188,11 @@ Partial Public Class Form2
     Private Sub D_RB_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles F_RB.CheckedChanged, D_RB.CheckedChanged
         If Not device Is Nothing Then
             If F_RB.Checked Then
-                device.DeviceProgram_Radio.REGIN_IN_OUT = 1
+                device.DeviceProgram_Radio.REGIM_IN_OUT = 1
                 TIZM_nud.Enabled = True
             End If
             If D_RB.Checked Then
-                device.DeviceProgram_Radio.REGIN_IN_OUT = 0
+                device.DeviceProgram_Radio.REGIM_IN_OUT = 0
                 TIZM_nud.Enabled = False
             End If
         End If
