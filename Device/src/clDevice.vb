@@ -131,7 +131,7 @@ Partial Public Class clDevice
     Private Function GetCommandByte(ByVal cmd As Byte, ByVal data() As Byte, ByVal adress As Integer)
 
         Dim outer_bytes As New ArrayList
-        Dim outer As Byte() = BitConverter.GetBytes(Convert.ToInt32(adress))
+        Dim outer As Byte() = BitConverter.GetBytes(adress)
 
         outer_bytes.Add(CType(&H30, Byte)) 'version
         outer_bytes.Add(cmd)
@@ -171,8 +171,6 @@ Partial Public Class clDevice
         Dim ports() As String
         Dim device_count As Integer = 0
         Dim max_value As Integer
-        Dim val0 As String = ""
-        Dim errmessage As String
         Dim answer As DialogResult = DialogResult.None
 
         If (_rw.AUTO_USB = True) Then
@@ -464,8 +462,6 @@ Partial Public Class clDevice
         ' When no device is detected, err stays 0, so no reconnect is offered.
         Call RequestToReconect(err)
 
-        Return
-
     End Sub
 
 
@@ -520,17 +516,14 @@ Partial Public Class clDevice
     Public Sub RUN(ByVal key As eCMD, Optional ByVal value As Object = Nothing)
 
 
-        Dim sp As SerialPort
         If (thread Is Nothing) Then
-            sp = serial
-            With sp
+            With serial
                 .BaudRate = _rw.BAUDRATE
                 .DataBits = _rw.DATABITS
                 .Parity = CInt([Enum].Parse(GetType(System.IO.Ports.Parity), _rw.PARITY))
                 .StopBits = CInt([Enum].Parse(GetType(System.IO.Ports.StopBits), _rw.STOPBITS))
                 .Handshake = CInt([Enum].Parse(GetType(System.IO.Ports.Handshake), _rw.HANDSHAKE))
             End With
-            sp = Nothing
 
             Select Case key
                 Case eCMD.DetectDevice

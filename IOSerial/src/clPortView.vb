@@ -19,10 +19,6 @@ Public Class clPortView
         ' GetNames orders by value, so index 1 is "One". Index 3 below is 9600 baud.
         Me.StopBits.SelectedIndex = 1
         Me.Handshake.Items.AddRange(System.Enum.GetNames(GetType(Handshake)))
-        Dim statePort As String = "Close"
-        If Not comport.Port Is Nothing Then
-            If comport.Port.IsOpen Then statePort = "Open"
-        End If
         Me.txtSend.CharacterCasing = CharacterCasing.Upper
         Me.Handshake.SelectedIndex = 0
         Me.BaudRate.SelectedIndex = 3
@@ -115,8 +111,6 @@ Public Class clPortView
             Me.btnOpen.Enabled = True
             Me.btnClose.Enabled = False
             Me.btnSend.Enabled = False
-            Dim statePort As String = "Close"
-            If comport.Port.IsOpen Then statePort = "Open"
         Catch ex As Exception
 
         End Try
@@ -129,14 +123,11 @@ Public Class clPortView
                 ' switch to the open state.
                 If Not .IsOpen Then
                     .DataBits = Convert.ToInt32(Me.DataBits.Value)
-                    Dim eValue As Object = System.Enum.Parse(GetType(Parity), Me.Parity.Text)
-                    .Parity = eValue
-                    eValue = System.Enum.Parse(GetType(StopBits), Me.StopBits.Text)
-                    .StopBits = eValue
+                    .Parity = System.Enum.Parse(GetType(Parity), Me.Parity.Text)
+                    .StopBits = System.Enum.Parse(GetType(StopBits), Me.StopBits.Text)
                     .PortName = Me.Port.Text
                     .BaudRate = Me.BaudRate.Text
-                    eValue = System.Enum.Parse(GetType(Handshake), Me.Handshake.Text)
-                    .Handshake = eValue
+                    .Handshake = System.Enum.Parse(GetType(Handshake), Me.Handshake.Text)
                     .Open()
                 End If
             End With
@@ -145,19 +136,13 @@ Public Class clPortView
             Me.btnOpen.Enabled = False
             Me.btnClose.Enabled = True
             Me.btnSend.Enabled = True
-            Dim statePort As String = "Close"
-            If comport.Port.IsOpen Then statePort = "Open"
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try
     End Sub
     Private Sub UIText(ByVal val As Char)
         Try
-            Dim hexText As String = Nothing
-            hexText &= dtohc(Asc(val)) & " "
-            If hexText.Length > 0 Then
-                hexText = hexText.Remove(hexText.Length - 1, 1)
-            End If
+            Dim hexText As String = dtohc(Asc(val))
             Dim spis As String
             If Me.Hex.Checked Then
                 ' In hex mode each received character gets its own prefixed line.
