@@ -1,4 +1,4 @@
-' Form1's jobs against the radio module's stand-in.
+' Form1 against the radio module's stand-in: connect, read, edit, apply and defaults.
 Public Class Form1DeviceTests
 
     Private Shared Function Register(ByVal form As MellaNix.Form1, ByVal i As Integer) As NumericUpDown
